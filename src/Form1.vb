@@ -22,6 +22,7 @@ Public Class Form1
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
+        cboLanguage.SelectedIndex = 0
         For Each Projekt As String In My.Application.CommandLineArgs
 
             OpenFileDialog1.FileName = Projekt
@@ -44,7 +45,6 @@ Public Class Form1
         Next
 
         Menu = MainMenu1
-        cboLanguage.SelectedIndex = 0
 
     End Sub
 

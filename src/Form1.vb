@@ -118,7 +118,7 @@ Public Class Form1
                     End If
                     ' The process is started without waiting, so this handler returns as soon as
                     ' it is launched.
-                    Dim externalProcess As New ProcessStartInfo(txtApplicationName.Text)
+                    Dim externalProcess As New ProcessStartInfo(txtApplicationName.Text & ".exe")
                     Process.Start(externalProcess)
                 Catch ex As Exception
                     MessageBox.Show(String.Format("Fehler beim Ausführen von ""{0}""!", txtApplicationName.Text), Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -181,7 +181,7 @@ Public Class Form1
                         MessageBox.Show(String.Format("Die Datei ""{0}"" kann nicht gefunden und daher auch nicht ausgeführt werden!", txtApplicationName.Text), Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Return
                     End If
-                    Dim externalProcess As New ProcessStartInfo(Speicherort & txtApplicationName.Text)
+                    Dim externalProcess As New ProcessStartInfo(Speicherort & txtApplicationName.Text & ".exe")
                     Process.Start(externalProcess)
                 Catch ex As Exception
                     MessageBox.Show(String.Format("Fehler beim Ausführen von ""{0}""!", txtApplicationName.Text), Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -51,6 +51,15 @@ Friend Module Harness
         GetType(FileDialog).GetMethod("OnFileOk", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dialog, {New ComponentModel.CancelEventArgs()})
     End Sub
 
+    ''' <summary>Waits until a compiled program has written the given file, and returns its text.</summary>
+    Friend Function WaitForFile(path As String) As String
+        Dim deadline = Date.Now.AddSeconds(30)
+        While Not IO.File.Exists(path) AndAlso Date.Now < deadline
+            Threading.Thread.Sleep(100)
+        End While
+        Return IO.File.ReadAllText(path)
+    End Function
+
     ''' <summary>Writes the four files of a project, as Projekt Speichern lays them out.</summary>
     Friend Sub WriteProject(path As String, source As String, name As String, mainClass As String, language As Integer)
         IO.File.WriteAllText(path, source)
@@ -61,14 +70,29 @@ Friend Module Harness
 
 End Module
 
-''' <summary>Gives each test a temporary directory of its own and deletes it afterwards.</summary>
+''' <summary>Gives each test a temporary working directory of its own, deleted when the tests end.</summary>
 Public MustInherit Class TestWithTempDirectory
     Implements IDisposable
 
     Protected ReadOnly TempDirectory As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+    Private ReadOnly WorkingDirectory As String = Environment.CurrentDirectory
+
+    ''' <summary>The compile jobs write into the working directory, so the test works in its own.</summary>
+    Public Sub New()
+        Environment.CurrentDirectory = TempDirectory
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        IO.Directory.Delete(TempDirectory, True)
+        Environment.CurrentDirectory = WorkingDirectory
+        DeleteWhenTestsEnd(TempDirectory)
+    End Sub
+
+    ''' <summary>
+    ''' A compile loads the compiled program into the test process, and each later compile
+    ''' references every loaded assembly, so its folder must stay until the tests end.
+    ''' </summary>
+    Protected Shared Sub DeleteWhenTestsEnd(folder As String)
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() IO.Directory.Delete(folder, True)
     End Sub
 
 End Class

@@ -44,6 +44,7 @@ Partial Class Form1
         Me.MenuItem1 = New System.Windows.Forms.MenuItem()
         Me.MenuItem2 = New System.Windows.Forms.MenuItem()
         Me.MenuItem17 = New System.Windows.Forms.MenuItem()
+        Me.MenuItem18 = New System.Windows.Forms.MenuItem()
         Me.MenuItem3 = New System.Windows.Forms.MenuItem()
         Me.MenuItem6 = New System.Windows.Forms.MenuItem()
         Me.MenuItem7 = New System.Windows.Forms.MenuItem()
@@ -210,7 +211,7 @@ Partial Class Form1
         'MenuItem1
         '
         Me.MenuItem1.Index = 0
-        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem2, Me.MenuItem17, Me.MenuItem3, Me.MenuItem6, Me.MenuItem7, Me.MenuItem8, Me.MenuItem9, Me.MenuItem10, Me.MenuItem11})
+        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem2, Me.MenuItem17, Me.MenuItem18, Me.MenuItem3, Me.MenuItem6, Me.MenuItem7, Me.MenuItem8, Me.MenuItem9, Me.MenuItem10, Me.MenuItem11})
         Me.MenuItem1.Text = "Programmierung"
         '
         'MenuItem2
@@ -224,39 +225,44 @@ Partial Class Form1
         Me.MenuItem17.Index = 1
         Me.MenuItem17.Text = "Neu C#"
         '
+        'MenuItem18
+        '
+        Me.MenuItem18.Index = 2
+        Me.MenuItem18.Text = "Neues Projekt"
+        '
         'MenuItem3
         '
-        Me.MenuItem3.Index = 2
+        Me.MenuItem3.Index = 3
         Me.MenuItem3.Text = "-"
         '
         'MenuItem6
         '
-        Me.MenuItem6.Index = 3
+        Me.MenuItem6.Index = 4
         Me.MenuItem6.Text = "Projekt Speichern"
         '
         'MenuItem7
         '
-        Me.MenuItem7.Index = 4
+        Me.MenuItem7.Index = 5
         Me.MenuItem7.Text = "Projekt Öffnen"
         '
         'MenuItem8
         '
-        Me.MenuItem8.Index = 5
+        Me.MenuItem8.Index = 6
         Me.MenuItem8.Text = "-"
         '
         'MenuItem9
         '
-        Me.MenuItem9.Index = 6
+        Me.MenuItem9.Index = 7
         Me.MenuItem9.Text = "Erstellen, Speichern und Debuggen"
         '
         'MenuItem10
         '
-        Me.MenuItem10.Index = 7
+        Me.MenuItem10.Index = 8
         Me.MenuItem10.Text = "-"
         '
         'MenuItem11
         '
-        Me.MenuItem11.Index = 8
+        Me.MenuItem11.Index = 9
         Me.MenuItem11.Text = "Beenden"
         '
         'MenuItem12
@@ -308,6 +314,7 @@ Partial Class Form1
         '
         'txtSource
         '
+        Me.txtSource.ContextMenuStrip = Me.ContextMenuStrip1
         Me.txtSource.Location = New System.Drawing.Point(12, 131)
         Me.txtSource.Name = "txtSource"
         Me.txtSource.Size = New System.Drawing.Size(516, 198)
@@ -398,6 +405,7 @@ Partial Class Form1
     Friend WithEvents MenuItem15 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem16 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem17 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem18 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog

@@ -269,8 +269,8 @@ Public Class Form1
 
     End Sub
 
-    Private Sub MenuItem18_Click(sender As Object, e As EventArgs)
-
+    Private Sub MenuItem18_Click(sender As Object, e As EventArgs) Handles MenuItem18.Click
+        SelectDialog.ShowDialog()
     End Sub
 
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click

@@ -21,6 +21,21 @@ Public Class SelectDialog
             ' the designer.
             If ListView1.FocusedItem.Text = "Windows-Forms Anwendung" Then
 
+                Form1.txtSource.Text = "Option Explicit On" + vbCrLf +
+"Option Strict On" + vbCrLf +
+vbCrLf + "Imports System.Windows.Forms" + vbCrLf +
+"Imports System" + vbCrLf +
+"Public Class Main" & vbCrLf & vbCrLf &
+ " Public Shared Sub Main()" & vbCrLf &
+ "  Application.Run(New Form)" & vbCrLf &
+ " End Sub" & vbCrLf & vbCrLf &
+ "End Class"
+
+                Form1.txtApplicationName.Text = TextBox1.Text
+                Form1.cboLanguage.SelectedIndex = 0
+                Form1.cboLanguage.Enabled = False
+
+                Me.Close()
             ElseIf ListView1.FocusedItem.Text = "Konsolenanwendung" Then
 
                 Form1.txtSource.Text = "Option Explicit On" + vbCrLf +
@@ -43,7 +58,11 @@ vbCrLf + "Imports System.Windows.Forms" + vbCrLf +
         ElseIf ComboBox1.SelectedIndex = 1 Then
 
             If ListView1.FocusedItem.Text = "Windows-Forms Anwendung" Then
-
+                Form1.cboLanguage.SelectedIndex = 1
+                Form1.cboLanguage.Enabled = False
+                Form1.txtApplicationName.Text = TextBox1.Text
+                Form1.txtSource.Text = ""
+                Me.Close()
             ElseIf ListView1.FocusedItem.Text = "Konsolenanwendung" Then
                 Form1.cboLanguage.SelectedIndex = 1
                 Form1.cboLanguage.Enabled = False

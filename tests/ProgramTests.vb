@@ -53,6 +53,21 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
+    Public Sub SourceBoxMenuActsOnTheSource()
+        RunProgram({},
+            Sub(form)
+                Dim source = form.txtSource.Text
+                Assert.Same(form.ContextMenuStrip1, form.txtSource.ContextMenuStrip)
+                form.AllesAuswählenToolStripMenuItem.PerformClick()
+                form.CodeAusschneidenToolStripMenuItem.PerformClick()
+                Assert.Equal("", form.txtSource.Text)
+                form.CodeEinfügenToolStripMenuItem.PerformClick()
+                ' Mono's RichTextBox gives the cut text a line end of its own.
+                Assert.Equal(source, form.txtSource.Text.TrimEnd())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BeendenEndsTheProgram()
         RunProgram({},
             Sub(form)

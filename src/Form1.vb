@@ -13,6 +13,7 @@ Public Class Form1
         ' Index 0 is "Visual Basic" in the combo box, matching the template taken from the hidden
         ' VBDefaultScript box.
         txtSource.Text = VBDefaultScript.Text
+        txtMainClassName.Text = "Main"
         cboLanguage.SelectedIndex = 0
     End Sub
 
@@ -50,7 +51,8 @@ Public Class Form1
 
     Private Sub MenuItem17_Click(sender As Object, e As EventArgs) Handles MenuItem17.Click
         txtApplicationName.Clear()
-        txtSource.Text = "/Usinganweisungen" & vbNewLine & vbNewLine & vbNewLine & "public class Main" & vbNewLine & "{" & vbNewLine & "public static void Main()" & vbNewLine & "{" & vbNewLine & "Console.WriteLine(""Hello World!"")" & vbNewLine & "}" & vbNewLine & "}"
+        txtSource.Text = "//Usinganweisungen" & vbNewLine & "using System;" & vbNewLine & vbNewLine & "public class Program" & vbNewLine & "{" & vbNewLine & "public static void Main()" & vbNewLine & "{" & vbNewLine & "Console.WriteLine(""Hello World!"");" & vbNewLine & "}" & vbNewLine & "}"
+        txtMainClassName.Text = "Program"
         ' Index 1 is "Visual C#". The combo box is disabled, so the language changes only through
         ' code like this.
         cboLanguage.SelectedIndex = 1

@@ -32,6 +32,7 @@ vbCrLf + "Imports System.Windows.Forms" + vbCrLf +
  "End Class"
 
                 Form1.txtApplicationName.Text = TextBox1.Text
+                Form1.txtMainClassName.Text = "Main"
                 Form1.cboLanguage.SelectedIndex = 0
                 Form1.cboLanguage.Enabled = False
 
@@ -49,6 +50,7 @@ vbCrLf + "Imports System.Windows.Forms" + vbCrLf +
  "End Class"
 
                 Form1.txtApplicationName.Text = TextBox1.Text
+                Form1.txtMainClassName.Text = "Main"
                 Form1.cboLanguage.SelectedIndex = 0
                 Form1.cboLanguage.Enabled = False
 

@@ -37,19 +37,23 @@ Public Class ProgramTests
                 form.MenuItem17.PerformClick()
                 form.MenuItem2.PerformClick()
                 Assert.Equal(form.VBDefaultScript.Text, form.txtSource.Text)
+                Assert.Equal("Main", form.txtMainClassName.Text)
                 Assert.Equal("Visual Basic", form.cboLanguage.Text)
             End Sub)
     End Sub
 
     <Fact>
     Public Sub NeuCSharpPutsTheCSharpSkeleton()
-        RunProgram({},
+        Dim messages = RunProgram({},
             Sub(form)
                 form.MenuItem17.PerformClick()
                 Assert.Equal("", form.txtApplicationName.Text)
                 Assert.Contains("public static void Main()", form.txtSource.Text)
                 Assert.Equal("Visual C#", form.cboLanguage.Text)
+                form.txtApplicationName.Text = "Skelett"
+                form.Button1.PerformClick()
             End Sub)
+        Assert.Equal("RT Programming: Kein Fehler aufgetreten.", Assert.Single(messages))
     End Sub
 
     <Fact>

@@ -35,6 +35,7 @@ Public Class SelectDialogTests
                 form.MenuItem18.PerformClick()
                 Assert.True(DialogClosed)
                 Assert.Equal("Rechner", form.txtApplicationName.Text)
+                Assert.Equal("Main", form.txtMainClassName.Text)
                 Assert.Equal("Visual Basic", form.cboLanguage.Text)
                 Assert.Contains("Console.WriteLine", form.txtSource.Text)
             End Sub)

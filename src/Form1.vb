@@ -203,14 +203,13 @@ Public Class Form1
     ''' with Demo.rtp.config, Demo.rtp.prgl.config and Demo.rtp.prog.config.
     ''' </summary>
     Private Sub SaveFileDialog1_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
-        Dim s As String = IO.Path.GetDirectoryName(SaveFileDialog1.FileName)
-        Dim d As String = SaveFileDialog1.FileName
-        IO.File.WriteAllText(d & ".config", txtApplicationName.Text)
+        Dim Projekt As String = SaveFileDialog1.FileName
+        IO.File.WriteAllText(Projekt & ".config", txtApplicationName.Text)
         ' The index is stored as decimal text, for example "1" for C#, and read back as a number
         ' when the project is opened.
-        IO.File.WriteAllText(d & ".prgl.config", cboLanguage.SelectedIndex)
-        IO.File.WriteAllText(d & ".prog.config", txtMainClassName.Text)
-        IO.File.WriteAllText(d, txtSource.Text)
+        IO.File.WriteAllText(Projekt & ".prgl.config", cboLanguage.SelectedIndex)
+        IO.File.WriteAllText(Projekt & ".prog.config", txtMainClassName.Text)
+        IO.File.WriteAllText(Projekt, txtSource.Text)
         SaveFileDialog1.FileName = ""
     End Sub
 

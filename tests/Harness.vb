@@ -77,7 +77,7 @@ Public MustInherit Class TestWithTempDirectory
     Protected ReadOnly TempDirectory As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
     Private ReadOnly WorkingDirectory As String = Environment.CurrentDirectory
 
-    ''' <summary>The compile jobs write into the working directory, so the test works in its own.</summary>
+    ''' <summary>Compiling writes into the working directory, so the test works in its own.</summary>
     Public Sub New()
         Environment.CurrentDirectory = TempDirectory
     End Sub
